@@ -32,10 +32,9 @@ Public Class Form1
     Dim strbijhouden, strscorefields() As String
     Dim intTijd As Integer = werktijd
     ''' <summary>
-    ''' This runs during field initialisation, before the archive is read in New. The dialog
-    ''' therefore receives the defaults above, not the stored difficulty and time.
+    ''' Made in New once the archive is read, so the dialog receives the stored difficulty and time.
     ''' </summary>
-    Dim frmSet As New Settings(moeilijkheidfactor, KidsMaxVal, werktijd)
+    Dim frmSet As Settings
 
     Public Sub New()
 
@@ -54,6 +53,7 @@ Public Class Form1
 
         moeilijkheidfactor = strscorefields(2)
         werktijd = CInt(strscorefields(3))
+        frmSet = New Settings(moeilijkheidfactor, KidsMaxVal, werktijd)
         ' Kids mode scores out of 10 instead of 25 and hides the sixth number and the power and
         ' divide operators.
         If moeilijkheidfactor = "Kids" Then

@@ -19,11 +19,12 @@ Module LeesSchrijf
                 Else
                     ''''create file
                     schrijfstream = New StreamWriter("scores")
-                    ' A missing file is created with 0 points and 0 games, and "Done" is returned
-                    ' instead of a score line.
-                    schrijfstream.WriteLine(0 & ";" & 0 & ";" & strSpeler & ";" & intSpeeltijd)
+                    ' A missing file is created with 0 points and 0 games, and the line written is
+                    ' returned as a read line would be.
+                    intscorebord = 0 & ";" & 0 & ";" & strSpeler & ";" & intSpeeltijd
+                    schrijfstream.WriteLine(intscorebord)
                     schrijfstream.Close()
-                    Return "Done"
+                    Return intscorebord
                     '''End Create
                 End If
 

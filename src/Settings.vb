@@ -22,11 +22,12 @@ Public Class Settings
             tbxMaxkidsnr.Text = Kidsnr
         End If
 
-        ' Checking a radio button here raises its CheckedChanged handler, so the timer box shows
-        ' that handler's default (0, 75 or 150) rather than timing.
+        ' Checking a radio button here raises its CheckedChanged handler, which writes its
+        ' default (0, 75 or 150) into the timer box, so timing is written again after it.
         If timing > 0 Then
             rbtnNotime.Checked = False
             rbtnTimed.Checked = True
+            tbxTimerval.Text = timing.ToString
             lblMaxtime.Visible = True
             tbxTimerval.Visible = True
 

@@ -23,6 +23,14 @@ Public Class JobTests
     End Sub
 
     <Fact>
+    Public Sub Start_TheFirstStartCreatesTheArchive()
+        Dim game = StartGame()
+        Assert.Equal("0;0;Adult;75", Archive())
+        Assert.Equal("Punten:" & vbCrLf & "0", game.lblPunten.Text)
+        Assert.True(game.Timer1.Enabled)
+    End Sub
+
+    <Fact>
     Public Sub Calculate_FillsBerekengetalAndWinsAtTheTarget()
         Dim game = StartGame("0;0;Adult;0")
         Deal(game, 32, 6, 10, 2, 75, 5, 2)
@@ -132,6 +140,28 @@ Public Class JobTests
         Assert.False(game.Timer1.Enabled)
         Assert.Equal("", game.lblTijd.Text)
         Assert.True(CBool(Field(game, "blBrekeningcompleet")))
+    End Sub
+
+    <Fact>
+    Public Sub Settings_OpensWithTheStoredSettingsAndKeepsThem()
+        Dim game = StartGame("3;2;Kids;0")
+        Dim shown As String = Nothing
+        ClickThrough(Sub(dialog)
+                         Dim settings = DirectCast(dialog, Settings)
+                         shown = settings.lblDiff.Text & " " & settings.rbtnNotime.Checked
+                         Press(settings.btnConfirmSet)
+                     End Sub, game.btnSettings)
+        Assert.Equal("Kids True", shown)
+        Assert.False(game.Timer1.Enabled)
+        Assert.Equal("Punten:" & vbCrLf & "3", game.lblPunten.Text)
+        Assert.Equal("3;2;Kids;0", Archive())
+    End Sub
+
+    <Fact>
+    Public Sub Settings_KeepsTheStoredTime()
+        Dim game = StartGame("0;0;Kids;120")
+        ClickThrough(Sub(dialog) Press(DirectCast(dialog, Settings).btnConfirmSet), game.btnSettings)
+        Assert.Equal("0;0;Kids;120", Archive())
     End Sub
 
     <Fact>
