@@ -110,8 +110,8 @@ Public Class Form1
         lblTussen2.Text = intTussen2.ToString
 
         ' A game is counted as soon as it is dealt, so the percentage includes the round still in
-        ' play. After this line the count is at least 1, which keeps the divisor of the percentage
-        ' above zero.
+        ' play. Reset Scores can bring the count back to 0 in the middle of a round, so the
+        ' percentage is only shown while the count is above zero.
         intTotalgames = intTotalgames + 1
         ' A werktijd of 0 turns the countdown off, and the time label is blanked.
         If werktijd > 0 Then
@@ -132,6 +132,7 @@ Public Class Form1
         intTussen2 = 0
         intBerekengetal = 0
         strOperator = ""
+        strOp = ""
         int1rst = 0
         int2nd = 0
 
@@ -233,12 +234,13 @@ Public Class Form1
     Private Sub btnBerekensom_Click(sender As Object, e As EventArgs) Handles btnBerekensom.Click
         ' Nothing is calculated until an operator has been picked.
         If strOperator = "" Then Exit Sub
-        ' If the first operand already equals the target, the round is won without calculating.
-        ' Setting strOperator to "Done" marks the round as ended.
+        ' If the first operand already equals the target, the round is won without calculating,
+        ' and blBrekeningcompleet marks the round as ended.
         If int1rst = intKeusGetal Then 'getal is al gevonden
             lblKeusgetal.BackColor = Color.PaleGreen
             lblBerekengetal.BackColor = Color.PaleGreen
             strOperator = "Done"
+            blBrekeningcompleet = True
             If werktijd > 0 Then Timer1.Stop()
             MsgBox("Het getal is gemaakt!" & vbCrLf & "Je krijgt " & maxpunt & " punten")
             intTotalpoint = intTotalpoint + maxpunt
@@ -632,7 +634,11 @@ Public Class Form1
         MsgBox("Het getal is niet gemaakt" & vbCrLf & "Je krijgt " & intResult.ToString & " punten")
         intTotalpoint = intTotalpoint + intResult
         lblPunten.Text = "Punten:" & vbCrLf & intTotalpoint.ToString
-        lblGames.Text = "Games:" & vbCrLf & intTotalgames.ToString & vbCrLf & Math.Round((intTotalpoint / intTotalgames) * percentfactor) & "% "
+        If intTotalgames > 0 Then
+            lblGames.Text = "Games:" & vbCrLf & intTotalgames.ToString & vbCrLf & Math.Round((intTotalpoint / intTotalgames) * percentfactor) & "% "
+        Else
+            lblGames.Text = "Games:" & vbCrLf & intTotalgames.ToString
+        End If
         blBrekeningcompleet = True
     End Sub
 
@@ -661,7 +667,11 @@ Public Class Form1
             intTotalpoint = intTotalpoint + intResult
             blBrekeningcompleet = True
             lblPunten.Text = "Punten:" & vbCrLf & intTotalpoint.ToString
-            lblGames.Text = "Games:" & vbCrLf & intTotalgames.ToString & vbCrLf & Math.Round((intTotalpoint / intTotalgames) * percentfactor) & "% "
+            If intTotalgames > 0 Then
+                lblGames.Text = "Games:" & vbCrLf & intTotalgames.ToString & vbCrLf & Math.Round((intTotalpoint / intTotalgames) * percentfactor) & "% "
+            Else
+                lblGames.Text = "Games:" & vbCrLf & intTotalgames.ToString
+            End If
         End If
     End Sub
 

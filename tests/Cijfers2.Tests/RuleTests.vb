@@ -74,4 +74,34 @@ Public Class RuleTests
         Assert.Equal("Je krijgt 0 punten", Messages.Last().Split(ChrW(10)).Last())
         Assert.Equal("Punten:" & vbCrLf & "19", game.lblPunten.Text)
     End Sub
+    <Fact>
+    Public Sub Calculate_AWinThroughTheFirstOperandCompletesTheRound()
+        Dim game = StartGame("0;0;Adult;0")
+        Deal(game, 150, 6, 10, 2, 75, 5, 2)
+        Click(game.lblGetal1, game.lblPlus, game.lblGetal2, game.btnBerekensom)
+        Click(game.lblGetal4, game.lblMaal, game.lblGetal3, game.btnBerekensom)
+        Click(game.lblTussen1, game.lblPlus, game.lblGetal5, game.btnBerekensom, game.btnBestresult)
+        Assert.Equal({"Het getal is gemaakt!" & vbCrLf & "Je krijgt 25 punten", "Berekening is compleet!"}, Messages)
+        Assert.Equal("Punten:" & vbCrLf & "25", game.lblPunten.Text)
+    End Sub
+
+    <Fact>
+    Public Sub ResetBerekening_ClearsTheOperatorSign()
+        Dim game = StartGame("0;0;Adult;0")
+        Click(game.lblGetal1, game.lblPlus, game.btnResetberekening)
+        Assert.Equal("0  0 =", game.lblSom.Text)
+    End Sub
+
+    <Fact>
+    Public Sub Scoring_AfterResetScoresShowsNoPercentage()
+        Dim game = StartGame("10;2;Adult;0")
+        Click(game.btnResetscore, game.btnBestresult)
+        Assert.Equal("Games:" & vbCrLf & "0", game.lblGames.Text)
+
+        Dim timed = StartGame("10;2;Adult;1")
+        Click(timed.btnResetscore)
+        Tick(timed.Timer1)
+        Tick(timed.Timer1)
+        Assert.Equal("Games:" & vbCrLf & "0", timed.lblGames.Text)
+    End Sub
 End Class
