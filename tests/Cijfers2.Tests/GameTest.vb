@@ -11,7 +11,7 @@ Public MustInherit Class GameTest
 
     Private ReadOnly oldFolder As String = Environment.CurrentDirectory
     Private ReadOnly games As New List(Of Form1)
-    Protected ReadOnly Folder As String = Path.Combine(Path.GetTempPath(), Path.GetRandomFileName())
+    Private ReadOnly Folder As String = Path.Combine(Path.GetTempPath(), Path.GetRandomFileName())
     Protected ReadOnly Messages As New List(Of String)
 
     Protected Sub New()
