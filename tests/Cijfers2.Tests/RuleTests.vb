@@ -74,6 +74,7 @@ Public Class RuleTests
         Assert.Equal("Je krijgt 0 punten", Messages.Last().Split(ChrW(10)).Last())
         Assert.Equal("Punten:" & vbCrLf & "19", game.lblPunten.Text)
     End Sub
+
     <Fact>
     Public Sub Calculate_AWinThroughTheFirstOperandCompletesTheRound()
         Dim game = StartGame("0;0;Adult;0")
