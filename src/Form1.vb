@@ -232,6 +232,10 @@ Public Class Form1
     End Sub
 
     Private Sub btnBerekensom_Click(sender As Object, e As EventArgs) Handles btnBerekensom.Click
+        If blBrekeningcompleet Then
+            MsgBox("Berekening is compleet!")
+            Exit Sub
+        End If
         ' Nothing is calculated until an operator has been picked.
         If strOperator = "" Then Exit Sub
         ' If the first operand already equals the target, the round is won without calculating,
@@ -302,7 +306,7 @@ Public Class Form1
             Else
                 lblGames.Text = "Games:" & vbCrLf & intTotalgames.ToString
             End If
-            ' This flag blocks Reset Berekening and Best Result until the next deal.
+            ' This flag blocks Bereken Som, Reset Berekening and Best Result until the next deal.
             blBrekeningcompleet = True
         End If
     End Sub

@@ -61,6 +61,8 @@ Public Class Settings
     Private Sub rbtnNotime_CheckedChanged(sender As Object, e As EventArgs) Handles rbtnNotime.CheckedChanged
         ' 0 means no limit, matching the timing > 0 test in New.
         tbxTimerval.Text = 0
+        lblMaxtime.Visible = False
+        tbxTimerval.Visible = False
     End Sub
     Private Sub btnConfirmSet_Click(sender As Object, e As EventArgs) Handles btnConfirmSet.Click
         Me.Close()
@@ -69,6 +71,8 @@ Public Class Settings
     ''' The timed default is 150 for Kids and 75 for Adults.
     ''' </summary>
     Private Sub rbtnTimed_CheckedChanged(sender As Object, e As EventArgs) Handles rbtnTimed.CheckedChanged
+        lblMaxtime.Visible = True
+        tbxTimerval.Visible = True
         If rbtnKids.Checked Then
             tbxTimerval.Text = 150
         Else

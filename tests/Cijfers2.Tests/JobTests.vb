@@ -165,6 +165,21 @@ Public Class JobTests
     End Sub
 
     <Fact>
+    Public Sub Settings_ShowsTheTimeBoxOnlyWhenTimed()
+        Dim game = StartGame("0;0;Adult;0")
+        Dim shown As String = Nothing
+        ClickThrough(Sub(dialog)
+                         Dim settings = DirectCast(dialog, Settings)
+                         settings.rbtnTimed.Checked = True
+                         shown = settings.lblMaxtime.Visible & " " & settings.tbxTimerval.Visible
+                         settings.rbtnNotime.Checked = True
+                         shown &= " " & settings.lblMaxtime.Visible & " " & settings.tbxTimerval.Visible
+                         Press(settings.btnConfirmSet)
+                     End Sub, game.btnSettings)
+        Assert.Equal("True True False False", shown)
+    End Sub
+
+    <Fact>
     Public Sub Exit_StoresTheScoresForTheNextStart()
         Dim game = StartGame("0;0;Adult;75")
         Deal(game, 20, 1, 2, 3, 4, 5, 6)

@@ -87,6 +87,15 @@ Public Class RuleTests
     End Sub
 
     <Fact>
+    Public Sub Calculate_AfterAWinScoresNoMore()
+        Dim game = StartGame("0;0;Kids;0")
+        Deal(game, 9, 3, 6, 1, 2, 4, 5)
+        Click(game.lblGetal1, game.lblPlus, game.lblGetal2, game.btnBerekensom, game.lblPlus, game.btnBerekensom)
+        Assert.Equal({"Het getal is gemaakt!" & vbCrLf & "Je krijgt 10 punten", "Berekening is compleet!"}, Messages)
+        Assert.Equal("Punten:" & vbCrLf & "10", game.lblPunten.Text)
+    End Sub
+
+    <Fact>
     Public Sub ResetBerekening_ClearsTheOperatorSign()
         Dim game = StartGame("0;0;Adult;0")
         Click(game.lblGetal1, game.lblPlus, game.btnResetberekening)
