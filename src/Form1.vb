@@ -256,6 +256,8 @@ Public Class Form1
             End If
         ElseIf strOperator = "Deel" AndAlso (int2nd = 0 OrElse int1rst Mod int2nd > 0) Then 'Deel geeft geen geheel getal op
             MsgBox("Dit levert geen geheel getal op")
+        ElseIf Math.Abs(If(strOperator = "Macht", int1rst ^ int2nd, Calculate.Calculation(int1rst, int2nd, strOperator))) > Integer.MaxValue Then 'past niet in een Integer
+            MsgBox("Dit getal is te groot")
         Else
             ' The result goes back into Berekengetal when it is still 0 or when its label was one
             ' of the two operands. Otherwise it fills Tussen1 if that is empty or was used, and

@@ -46,6 +46,9 @@ Public Class Settings
         lblMaxnr.Visible = False
         tbxMaxkidsnr.Visible = False
         lblDiff.Text = "Adult"
+        If rbtnTimed.Checked Then
+            tbxTimerval.Text = 75
+        End If
     End Sub
     Private Sub rbtnKids_CheckedChanged(sender As Object, e As EventArgs) Handles rbtnKids.CheckedChanged
         lblMaxnr.Visible = True

@@ -32,7 +32,7 @@ Public Class RuleTests
     End Sub
 
     <Fact>
-    Public Sub Calculate_RefusesAUsedNumberAThirdNumberNoOperatorAndARemainder()
+    Public Sub Calculate_RefusesAUsedNumberAThirdNumberNoOperatorARemainderAndATooLargeResult()
         Dim game = StartGame("0;0;Adult;0")
         Deal(game, 100, 6, 10, 2, 75, 5, 2)
         Click(game.lblGetal1, game.lblGetal1)
@@ -44,6 +44,10 @@ Public Class RuleTests
 
         Click(game.lblDeel, game.btnBerekensom)
         Assert.Equal("Dit levert geen geheel getal op", Messages.Last())
+        Assert.Equal(0L, Field(game, "intBerekengetal"))
+
+        Click(game.lblGetal4, game.lblMacht, game.lblGetal5, game.btnBerekensom)
+        Assert.Equal("Dit getal is te groot", Messages.Last())
         Assert.Equal(0L, Field(game, "intBerekengetal"))
     End Sub
 
