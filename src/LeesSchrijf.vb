@@ -4,7 +4,7 @@ Module LeesSchrijf
     Public Function Lezenschrijven(ByVal strOperationkeuze As String, ByVal intpunten As Integer, ByVal intspellen As Integer, ByVal strSpeler As String, ByVal intSpeeltijd As Integer) As String
         Dim leesschrijf As StreamReader
         Dim schrijfstream As StreamWriter
-        Dim intscorebord As String
+        Dim strscorebord As String
         ' The file holds one line: "points;games;player;playtime".
         Select Case strOperationkeuze
             Case "Lezen"
@@ -13,18 +13,18 @@ Module LeesSchrijf
                 If My.Computer.FileSystem.FileExists("scores") Then   'Lezen
                     leesschrijf = New StreamReader("scores") 'open filestream met een reader type
                     ' Only the first line is read; an empty file returns Nothing.
-                    intscorebord = leesschrijf.ReadLine
+                    strscorebord = leesschrijf.ReadLine
                     leesschrijf.Close()
-                    Return intscorebord
+                    Return strscorebord
                 Else
                     ''''create file
                     schrijfstream = New StreamWriter("scores")
                     ' A missing file is created with 0 points and 0 games, and the line written is
                     ' returned as a read line would be.
-                    intscorebord = 0 & ";" & 0 & ";" & strSpeler & ";" & intSpeeltijd
-                    schrijfstream.WriteLine(intscorebord)
+                    strscorebord = 0 & ";" & 0 & ";" & strSpeler & ";" & intSpeeltijd
+                    schrijfstream.WriteLine(strscorebord)
                     schrijfstream.Close()
-                    Return intscorebord
+                    Return strscorebord
                     '''End Create
                 End If
 
