@@ -286,7 +286,6 @@ Public Class Form1
             End If
         End If
         blBerekengetalUsed = False
-        blBerekengetalUsed = False
         strOperator = ""
         strOp = ""
         int1rst = 0
